@@ -6,6 +6,7 @@ Imports System.Web.UI.WebControls
 Namespace ASP
 Public Class billing_billingparameter_aspx
     Inherits Global.Billing_BillingParameter
+    Implements System.Web.SessionState.IRequiresSessionState
 
     Private Shared __initialized As Boolean
     Private Shared __stringResource As Object
