@@ -13,7 +13,7 @@ dotnet build src/App.vbproj -nologo -v q
 [ -d node_modules/jquery-ui ] || npm install --no-audit --no-fund
 
 # The role and database are the ones in src/web.config's connection string.
-pg_ctlcluster 15 main start 2>/dev/null || true
+pg_ctlcluster 15 main start >/dev/null 2>&1 || true
 admin() { runuser -u postgres -- psql -qtAc "$1"; }
 [ "$(admin "SELECT 1 FROM pg_roles WHERE rolname = 'cas'")" = 1 ] || admin "CREATE ROLE cas LOGIN PASSWORD 'cas'"
 [ "$(admin "SELECT 1 FROM pg_database WHERE datname = 'cas'")" = 1 ] || admin "CREATE DATABASE cas OWNER cas"
