@@ -12,8 +12,8 @@ Namespace Cylaza.Mediware.CAS.Core
     ''' </summary>
     Public Class GenFunction
         ''' <summary>
-        ''' A session without HoCode (new or expired) is sent to the login URL of web.config, and
-        ''' the request ends there.
+        ''' A session without HoCode (new or expired) is sent to the login URL of web.config.
+        ''' Redirect ends the request by aborting the thread, which Page_Load's catch logs.
         ''' </summary>
         Public Sub CheckSession()
             Dim context As HttpContext = HttpContext.Current
