@@ -44,7 +44,11 @@ Public Module Site
 
     Public Function ErrorLog() As String
         Dim file As String = Path.Combine(Dir, "App_Data", "ErrorLog.txt")
-        Return If(IO.File.Exists(file), IO.File.ReadAllText(file), "")
+        If Not IO.File.Exists(file) Then Return ""
+        ' The site may be appending while the test reads.
+        Using reader As New StreamReader(New FileStream(file, FileMode.Open, FileAccess.Read, FileShare.ReadWrite))
+            Return reader.ReadToEnd()
+        End Using
     End Function
 End Module
 

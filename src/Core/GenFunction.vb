@@ -11,6 +11,8 @@ Namespace Cylaza.Mediware.CAS.Core
     ''' scripts for the browser.
     ''' </summary>
     Public Class GenFunction
+        Private Shared ReadOnly LogLock As New Object
+
         ''' <summary>
         ''' A session without HoCode (new or expired) is sent to the login URL of web.config.
         ''' Redirect ends the request by aborting the thread, which Page_Load's catch logs.
@@ -34,8 +36,11 @@ Namespace Cylaza.Mediware.CAS.Core
         ''' <summary>Appends the message and the exception to the error log named in web.config.</summary>
         Public Sub AddToLogFile(ByVal message As String, ByVal ex As Exception, ByVal userCode As String, ByVal formName As String)
             Dim path As String = HostingEnvironment.MapPath(ConfigurationManager.AppSettings("ErrorLogPath"))
-            Directory.CreateDirectory(System.IO.Path.GetDirectoryName(path))
-            File.AppendAllText(path, Now.ToString("yyyy-MM-dd HH:mm:ss") & " " & message & " " & userCode & " " & formName & vbLf & ex.ToString() & vbLf)
+            ' Requests log at the same time; one writer at a time keeps each entry.
+            SyncLock LogLock
+                Directory.CreateDirectory(System.IO.Path.GetDirectoryName(path))
+                File.AppendAllText(path, Now.ToString("yyyy-MM-dd HH:mm:ss") & " " & message & " " & userCode & " " & formName & vbLf & ex.ToString() & vbLf)
+            End SyncLock
         End Sub
 
         ''' <summary>
