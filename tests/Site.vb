@@ -92,14 +92,24 @@ Public Class Browser
         Return result
     End Function
 
-    ''' <summary>Posts the form back with the changed fields; Nothing removes a field (an unchecked box).</summary>
-    Public Sub Post(ByVal changes As Dictionary(Of String, String), Optional ByVal eventTarget As String = "")
+    ''' <summary>
+    ''' Posts the form back with the changed fields; Nothing removes a field (an unchecked box).
+    ''' With throughUpdatePanel it is UpdatePanel1's partial postback, and Html holds the delta.
+    ''' </summary>
+    Public Sub Post(ByVal changes As Dictionary(Of String, String), Optional ByVal eventTarget As String = "", Optional ByVal throughUpdatePanel As Boolean = False)
         Dim form As Dictionary(Of String, String) = Fields()
         form("__EVENTTARGET") = eventTarget
         For Each change As KeyValuePair(Of String, String) In changes
             If change.Value Is Nothing Then form.Remove(change.Key) Else form(change.Key) = change.Value
         Next
-        Dim response As HttpResponseMessage = _client.PostAsync(Site.Url & PagePath, New FormUrlEncodedContent(form)).Result
+        Dim request As New HttpRequestMessage(HttpMethod.Post, Site.Url & PagePath)
+        If throughUpdatePanel Then
+            form("ScriptManager1") = "UpdatePanel1|" & eventTarget
+            form("__ASYNCPOST") = "true"
+            request.Headers.Add("X-MicrosoftAjax", "Delta=true")
+        End If
+        request.Content = New FormUrlEncodedContent(form)
+        Dim response As HttpResponseMessage = _client.SendAsync(request).Result
         Html = response.Content.ReadAsStringAsync().Result
     End Sub
 
