@@ -122,7 +122,8 @@ Public Class Billing_BillingParameter
             End If
         Catch ex As Exception
             ' Exceptions are logged with the method name and the requested URL, and the page shows
-            ' no message. The other catch blocks in this class do the same.
+            ' no message. The other catch blocks in this class do the same, except Save's, which
+            ' also shows the failure text.
             _genfun.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & HttpContext.Current.Request.RawUrl, ex, "", "")
         End Try
     End Sub
@@ -239,7 +240,7 @@ Public Class Billing_BillingParameter
             ' other text is passed as typed.
             Bparam.Bcn_Creditdecround = IIf(txtCrround.Value = "", CType(0, Integer), txtCrround.Value)
             ' The four objects are passed in one call. A False return shows the failure text,
-            ' while an exception goes only to the log and the user sees no message.
+            ' and so does an exception, after the catch below logs it.
             If _billingBLL.SaveBillingParameter(Bparam, MultiHospital, Hospital, counter) Then
                 _genfun.RunScript(Me, "ShowError('Info','Data Saved Successfully');", False)
             Else
@@ -248,6 +249,7 @@ Public Class Billing_BillingParameter
 
         Catch ex As Exception
             _genfun.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & HttpContext.Current.Request.RawUrl, ex, "", "")
+            _genfun.RunScript(Me, "ShowError('Info','Data Cannot Be Saved');", False)
         End Try
     End Sub
     ''' <summary>

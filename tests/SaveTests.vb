@@ -52,13 +52,13 @@ Public Class SaveTests
     End Sub
 
     <Fact>
-    Public Sub ExceptionInSave_IsLoggedWithMethodAndUrl()
+    Public Sub ExceptionInSave_IsLoggedAndShownAsNotSaved()
         Dim logged As Integer = ErrorLog().Split({"Method : btnSave_Click , Exception: "}, StringSplitOptions.None).Length
         _browser.Save(New Dictionary(Of String, String) From {{"txtDescription", "NOT SAVED"}, {"txtDecimal", "x"}})
         Dim log As String() = ErrorLog().Split({"Method : btnSave_Click , Exception: "}, StringSplitOptions.None)
         Assert.Equal(logged + 1, log.Length)
         Assert.Contains("Exception Path : " & PagePath, log.Last())
-        Assert.DoesNotContain("ShowError", _browser.Html.Replace("function ShowError", ""))
+        Assert.Contains("ShowError('Info','Data Cannot Be Saved');", _browser.Html)
         Assert.StartsWith("TEST COUNTER|", Stored())
     End Sub
 End Class
