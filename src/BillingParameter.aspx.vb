@@ -108,7 +108,6 @@ Public Class Billing_BillingParameter
     Protected Sub Page_Load(sender As Object, e As System.EventArgs) Handles Me.Load
         Try
             _genfun.CheckSession()
-            Dim Outletcode As String = Session("OutletCode")
             _genfun.RunScript(Me, "datepicker();", True)
             ' Loading only on the first request keeps the user's edits on a postback. Reloading
             ' here would overwrite the posted values before btnSave_Click reads them.
@@ -131,9 +130,8 @@ Public Class Billing_BillingParameter
     Protected Sub btnSave_Click(sender As Object, e As EventArgs) Handles btnSave.Click
         Dim Bparam As New BillingParamDto
         Dim Hospital As New HospitalDto
-        Dim counter As BlCounterDto
+        Dim counter As New BlCounterDto
         Dim MultiHospital As New MultiHospitalDto
-        counter = New BlCounterDto()
         Dim Varstartdate As Date
 
         Try
@@ -198,7 +196,7 @@ Public Class Billing_BillingParameter
             Bparam.Bcc_Iprate = IIf(chkIPRateEdit.Checked, "Y", "N")
             ' Blank saves as 0. Any other text goes to the property as typed, without Val, and a
             ' zero is not blanked on load as the bill-number boxes are.
-            Bparam.Bcn_Netdecround = IIf(txtDecimal.Value = "", CType(0, Integer), txtDecimal.Value)
+            Bparam.Bcn_Netdecround = IIf(txtDecimal.Value = "", 0, txtDecimal.Value)
             Bparam.Bcc_Inpat_Defpaymode = ddlIpPayment.SelectedValue
             Bparam.Bcc_Nameedit = IIf(chkNameEditing.Checked, "Y", "N")
             Bparam.Bcc_Diableallratefield = IIf(chkDisableAmount.Checked, "Y", "N")
@@ -238,7 +236,7 @@ Public Class Billing_BillingParameter
 
             ' This follows the same rule as the net rounding box above: blank saves as 0, and
             ' other text is passed as typed.
-            Bparam.Bcn_Creditdecround = IIf(txtCrround.Value = "", CType(0, Integer), txtCrround.Value)
+            Bparam.Bcn_Creditdecround = IIf(txtCrround.Value = "", 0, txtCrround.Value)
             ' The four objects are passed in one call. A False return shows the failure text,
             ' and so does an exception, after the catch below logs it.
             If _billingBLL.SaveBillingParameter(Bparam, MultiHospital, Hospital, counter) Then
@@ -352,15 +350,15 @@ Public Class Billing_BillingParameter
                 ' A zero is shown as an empty box. Save reads the box back with Val, which turns
                 ' blank into 0, so "0" loads as "" and saves as 0 again, while "5" stays "5". The
                 ' bill-number and skip boxes below follow the same pattern.
-                txtBillFWSkip.Value = IIf(Val(CType(txtBillFWSkip.Value, String)) = 0, "", CType(txtBillFWSkip.Value, String))
+                txtBillFWSkip.Value = IIf(Val(txtBillFWSkip.Value) = 0, "", txtBillFWSkip.Value)
                 txtBillBWSkip.Value = IIf(IsDBNull(_dtItems.Rows(0).Item("Bcn_Back").ToString), "", _dtItems.Rows(0).Item("Bcn_Back").ToString)
-                txtBillBWSkip.Value = IIf(Val(CType(txtBillBWSkip.Value, String)) = 0, "", CType(txtBillBWSkip.Value, String))
+                txtBillBWSkip.Value = IIf(Val(txtBillBWSkip.Value) = 0, "", txtBillBWSkip.Value)
                 ddlAdvFormat.SelectedValue = IIf(IsDBNull(_dtItems.Rows(0).Item("Bcn_Advform").ToString), "", _dtItems.Rows(0).Item("Bcn_Advform").ToString)
                 txtAdvFWSkip.Value = IIf(IsDBNull(_dtItems.Rows(0).Item("Bcn_Advfor").ToString), "", _dtItems.Rows(0).Item("Bcn_Advfor").ToString)
-                txtAdvFWSkip.Value = IIf(Val(CType(txtAdvFWSkip.Value, String)) = 0, "", CType(txtAdvFWSkip.Value, String))
+                txtAdvFWSkip.Value = IIf(Val(txtAdvFWSkip.Value) = 0, "", txtAdvFWSkip.Value)
 
                 txtAdvBWSkip.Value = IIf(IsDBNull(_dtItems.Rows(0).Item("Bcn_Advbak").ToString), "", _dtItems.Rows(0).Item("Bcn_Advbak").ToString)
-                txtAdvBWSkip.Value = IIf(Val(CType(txtAdvBWSkip.Value, String)) = 0, "", CType(txtAdvBWSkip.Value, String))
+                txtAdvBWSkip.Value = IIf(Val(txtAdvBWSkip.Value) = 0, "", txtAdvBWSkip.Value)
                 ' The box is checked only when the column is exactly "Y"; "N", null or any other
                 ' text leaves it unchecked. Save writes back only "Y" or "N".
                 chkPrepritnt.Checked = IIf((IIf(IsDBNull(_dtItems.Rows(0).Item("Bcn_Preprint").ToString), "", _dtItems.Rows(0).Item("Bcn_Preprint").ToString)) = "Y", True, False)
@@ -380,21 +378,21 @@ Public Class Billing_BillingParameter
                 chkComp.Checked = IIf((IIf(IsDBNull(_dtItems.Rows(0).Item("Bcc_Complitype").ToString), "", _dtItems.Rows(0).Item("Bcc_Complitype").ToString)) = "Y", True, False)
                 ddlBillNoType.SelectedValue = IIf(IsDBNull(_dtItems.Rows(0).Item("Bcc_Bilsep").ToString), "", _dtItems.Rows(0).Item("Bcc_Bilsep").ToString)
                 txtCashBill.Value = IIf(IsDBNull(_dtItems.Rows(0).Item("Bcn_Cash").ToString), "", _dtItems.Rows(0).Item("Bcn_Cash").ToString)
-                txtCashBill.Value = IIf(Val(CType(txtCashBill.Value, String)) = 0, "", CType(txtCashBill.Value, String))
+                txtCashBill.Value = IIf(Val(txtCashBill.Value) = 0, "", txtCashBill.Value)
                 txtCashRefund.Value = IIf(IsDBNull(_dtItems.Rows(0).Item("Bcn_Refcash").ToString), "", _dtItems.Rows(0).Item("Bcn_Refcash").ToString)
-                txtCashRefund.Value = IIf(Val(CType(txtCashRefund.Value, String)) = 0, "", CType(txtCashRefund.Value, String))
+                txtCashRefund.Value = IIf(Val(txtCashRefund.Value) = 0, "", txtCashRefund.Value)
                 txtCreditBill.Value = IIf(IsDBNull(_dtItems.Rows(0).Item("Bcn_Credit").ToString), "", _dtItems.Rows(0).Item("Bcn_Credit").ToString)
-                txtCreditBill.Value = IIf(Val(CType(txtCreditBill.Value, String)) = 0, "", CType(txtCreditBill.Value, String))
+                txtCreditBill.Value = IIf(Val(txtCreditBill.Value) = 0, "", txtCreditBill.Value)
                 txtCreditRefund.Value = IIf(IsDBNull(_dtItems.Rows(0).Item("Bcn_Refcredit").ToString), "", _dtItems.Rows(0).Item("Bcn_Refcredit").ToString)
-                txtCreditRefund.Value = IIf(Val(CType(txtCreditRefund.Value, String)) = 0, "", CType(txtCreditRefund.Value, String))
+                txtCreditRefund.Value = IIf(Val(txtCreditRefund.Value) = 0, "", txtCreditRefund.Value)
                 txtCompBill.Value = IIf(IsDBNull(_dtItems.Rows(0).Item("Bcn_Compli").ToString), "", _dtItems.Rows(0).Item("Bcn_Compli").ToString)
-                txtCompBill.Value = IIf(Val(CType(txtCompBill.Value, String)) = 0, "", CType(txtCompBill.Value, String))
+                txtCompBill.Value = IIf(Val(txtCompBill.Value) = 0, "", txtCompBill.Value)
                 txtCompRefund.Value = IIf(IsDBNull(_dtItems.Rows(0).Item("Bcn_Refcompli").ToString), "", _dtItems.Rows(0).Item("Bcn_Refcompli").ToString)
-                txtCompRefund.Value = IIf(Val(CType(txtCompRefund.Value, String)) = 0, "", CType(txtCompRefund.Value, String))
+                txtCompRefund.Value = IIf(Val(txtCompRefund.Value) = 0, "", txtCompRefund.Value)
                 txtInBill.Value = IIf(IsDBNull(_dtItems.Rows(0).Item("Bcn_Inpat").ToString), "", _dtItems.Rows(0).Item("Bcn_Inpat").ToString)
-                txtInBill.Value = IIf(Val(CType(txtInBill.Value, String)) = 0, "", CType(txtInBill.Value, String))
+                txtInBill.Value = IIf(Val(txtInBill.Value) = 0, "", txtInBill.Value)
                 txtInRefund.Value = IIf(IsDBNull(_dtItems.Rows(0).Item("Bcn_Refinpat").ToString), "", _dtItems.Rows(0).Item("Bcn_Refinpat").ToString)
-                txtInRefund.Value = IIf(Val(CType(txtInRefund.Value, String)) = 0, "", CType(txtInRefund.Value, String))
+                txtInRefund.Value = IIf(Val(txtInRefund.Value) = 0, "", txtInRefund.Value)
                 ddlLabOutlet.SelectedValue = IIf(IsDBNull(_dtItems.Rows(0).Item("Laboutlet").ToString), "", _dtItems.Rows(0).Item("Laboutlet").ToString)
                 ddlRdOutlet.SelectedValue = IIf(IsDBNull(_dtItems.Rows(0).Item("Radoutlet").ToString), "", _dtItems.Rows(0).Item("Radoutlet").ToString)
                 chkReturn.Checked = IIf((IIf(IsDBNull(_dtItems.Rows(0).Item("Mhc_Retassamebilltype").ToString), "", _dtItems.Rows(0).Item("Mhc_Retassamebilltype").ToString)) = "Y", True, False)

@@ -14,7 +14,7 @@ Public Module Site
     Public Const PagePath As String = "/Billing/BillingParameter.aspx"
 
     Private Function ConnectionString() As String
-        Return XDocument.Load(Path.Combine(Dir, "web.config")).Descendants("add").First(Function(e) CStr(e.@name) = "CAS").@connectionString
+        Return XDocument.Load(Path.Combine(Dir, "web.config")).Descendants("add").First(Function(e) e.@name = "CAS").@connectionString
     End Function
 
     Public Function Scalar(ByVal sql As String, ByVal ParamArray values() As Object) As Object
